@@ -238,6 +238,7 @@ Public Class Form1
         'Show warning message of trial time limit
         MsgBox("Your 15 mins trial has ended, You can re-run the program for another 15 mins or" & Chr(13) & _
                "Activate the program by re-running the program and entering a valid serial number when prompted.")
+        Me.Enabled = True               're-enable the form, which Mono won't close while disabled
         Me.Close() 'close form
     End Sub
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
@@ -246,6 +247,10 @@ Public Class Form1
     End Sub
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         'opens the affiliate link in the web browser
-        Process.Start("http://www.mediasite.example/Affiliates.htm")
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            Process.Start("http://www.mediasite.example/Affiliates.htm")
+        Else 'Mono can't start a URL: hand it to the desktop's opener
+            Process.Start("xdg-open", "http://www.mediasite.example/Affiliates.htm")
+        End If
     End Sub
 End Class
