@@ -36,7 +36,7 @@ Friend Module Program
     ' Fills the prompt's box with the wrong serial and closes every dialog with OK.
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
         For Each dialog In Application.OpenForms.Cast(Of Form)().ToArray()
-            If TypeOf dialog Is Form1 OrElse TypeOf dialog Is Form2 OrElse Not dialog.Modal Then Continue For
+            If Not dialog.Modal Then Continue For
             For Each box In dialog.Controls.OfType(Of TextBox)()
                 box.Text = WrongSerial
             Next
