@@ -103,22 +103,25 @@ Public Class Form1
         Dim x As Integer = 0
         n = 1
 
-        Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
+        Try
+            Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
 
-        While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
-            Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-            Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
-            TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
+            While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
+                Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
+                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-            For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
-                Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
-            Next
-            x = x + 1
-        End While
-        Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-        FileClose(myIndex)                                                  'Closes MyFile
+                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                    Dim linkName As String = LineInput(1)                      'Reads next line as the link name
+                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                Next
+                x = x + 1
+            End While
+        Finally
+            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
+            FileClose(myIndex)                                                  'Closes MyFile
+        End Try
         Me.Text = "Gogglebox TV - TV Channels"
         If Me.Tag = "Trial" Then
             Me.Text = Me.Text & " - Trial Version"
@@ -137,22 +140,25 @@ Public Class Form1
         Dim x As Integer = 0
         n = 1
 
-        Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
+        Try
+            Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
 
-        While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
-            Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-            Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
-            TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
+            While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
+                Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
+                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-            For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
-                Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
-            Next
-            x = x + 1
-        End While
-        Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-        FileClose(myIndex)                                                  'Closes MyFile
+                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                    Dim linkName As String = LineInput(1)                      'Reads next line as the link name
+                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                Next
+                x = x + 1
+            End While
+        Finally
+            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
+            FileClose(myIndex)                                                  'Closes MyFile
+        End Try
         Me.Text = "Gogglebox TV - Radio Channels"
 
     End Sub
@@ -168,22 +174,25 @@ Public Class Form1
         Dim x As Integer = 0
         n = 1
 
-        Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
+        Try
+            Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
 
-        While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
-            Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-            Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
-            TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
+            While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
+                Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
+                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-            For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
-                Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
-            Next
-            x = x + 1
-        End While
-        Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-        FileClose(myIndex)                                                  'Closes MyFile
+                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                    Dim linkName As String = LineInput(1)                      'Reads next line as the link name
+                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                Next
+                x = x + 1
+            End While
+        Finally
+            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
+            FileClose(myIndex)                                                  'Closes MyFile
+        End Try
         Me.Text = "Gogglebox TV - Movies & Trailers"
 
 
@@ -211,22 +220,25 @@ Public Class Form1
         Dim x As Integer = 0
         n = 1
 
-        Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
+        Try
+            Msg = LineInput(1)                                                 'Reads the first line of MyFile as Msg
 
-        While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
-            Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-            Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
-            TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
+            While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
+                Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
+                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-            For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
-                Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
-            Next
-            x = x + 1
-        End While
-        Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-        FileClose(myIndex)                                                  'Closes MyFile
+                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                    Dim linkName As String = LineInput(1)                      'Reads next line as the link name
+                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                Next
+                x = x + 1
+            End While
+        Finally
+            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
+            FileClose(myIndex)                                                  'Closes MyFile
+        End Try
         Me.Text = "Gogglebox TV - Adult Clips"
     End Sub
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
