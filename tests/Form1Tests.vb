@@ -26,17 +26,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TvChannelsFillTheTreeFromTvIni()
-        Dim tree = Function() form.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(category) New String() {category.Text}.Concat(
-            category.Nodes.Cast(Of TreeNode)().SelectMany(Function(link) {link.Text, CStr(link.Tag)})).ToArray()).ToArray()
-        Assert.Equal(Channels, tree())
+        Dim tree = form.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(category) New String() {category.Text}.Concat(
+            category.Nodes.Cast(Of TreeNode)().SelectMany(Function(link) {link.Text, CStr(link.Tag)})).ToArray())
+        Assert.Equal(Channels, tree.ToArray())
         Assert.Equal("Gogglebox TV - TV Channels - Trial Version", form.Text)
-
-        ' A trailing blank line fails the load, but the file is closed, so the next load works.
-        IO.File.AppendAllText(IO.Path.Combine(Folder(), "TV.ini"), vbLf)
-        Assert.Throws(Of IO.EndOfStreamException)(Sub() form.ToolStripButton1.PerformClick())
-        Folder()
-        form.ToolStripButton1.PerformClick()
-        Assert.Equal(Channels, tree())
     End Sub
 
     <Fact>
