@@ -99,7 +99,7 @@ Public Class Form1
         FileOpen(1, MyFile, OpenMode.Input)                                'Opens MyFile as a numbered file for reading
 
         Dim NoStep As Integer                                              'Declare the loop counter as integer
-        Dim Msg, Nme, Choice As String                               'Declare Variable as strings
+        Dim Msg, linkCount, Choice As String                         'Declare Variable as strings
         Dim x As Integer = 0
         n = 1
 
@@ -108,13 +108,13 @@ Public Class Form1
 
             While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
                 Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                linkCount = LineInput(1)                                       'Reads next line of file and and sets variable as linkCount
                 TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                For NoStep = 1 To Val(linkCount)                               'For Loop that runs until the number of links in linkCount is reached
                     Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                    Dim linkUrl As String = LineInput(1)                       'Reads second line and sets it as variable linkUrl
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = linkUrl
                 Next
                 x = x + 1
             End While
@@ -136,7 +136,7 @@ Public Class Form1
         FileOpen(1, MyFile, OpenMode.Input)                                'Opens MyFile as a numbered file for reading
 
         Dim NoStep As Integer                                              'Declare the loop counter as integer
-        Dim Msg, Nme, Choice As String                               'Declare Variable as strings
+        Dim Msg, linkCount, Choice As String                         'Declare Variable as strings
         Dim x As Integer = 0
         n = 1
 
@@ -145,13 +145,13 @@ Public Class Form1
 
             While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
                 Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                linkCount = LineInput(1)                                       'Reads next line of file and and sets variable as linkCount
                 TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                For NoStep = 1 To Val(linkCount)                               'For Loop that runs until the number of links in linkCount is reached
                     Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                    Dim linkUrl As String = LineInput(1)                       'Reads second line and sets it as variable linkUrl
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = linkUrl
                 Next
                 x = x + 1
             End While
@@ -170,7 +170,7 @@ Public Class Form1
         FileOpen(1, MyFile, OpenMode.Input)                                'Opens MyFile as a numbered file for reading
 
         Dim NoStep As Integer                                              'Declare the loop counter as integer
-        Dim Msg, Nme, Choice As String                               'Declare Variable as strings
+        Dim Msg, linkCount, Choice As String                         'Declare Variable as strings
         Dim x As Integer = 0
         n = 1
 
@@ -179,13 +179,13 @@ Public Class Form1
 
             While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
                 Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                linkCount = LineInput(1)                                       'Reads next line of file and and sets variable as linkCount
                 TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                For NoStep = 1 To Val(linkCount)                               'For Loop that runs until the number of links in linkCount is reached
                     Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                    Dim linkUrl As String = LineInput(1)                       'Reads second line and sets it as variable linkUrl
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = linkUrl
                 Next
                 x = x + 1
             End While
@@ -216,7 +216,7 @@ Public Class Form1
         FileOpen(1, MyFile, OpenMode.Input)                                'Opens MyFile as a numbered file for reading
 
         Dim NoStep As Integer                                              'Declare the loop counter as integer
-        Dim Msg, Nme, Choice As String                               'Declare Variable as strings
+        Dim Msg, linkCount, Choice As String                         'Declare Variable as strings
         Dim x As Integer = 0
         n = 1
 
@@ -225,13 +225,13 @@ Public Class Form1
 
             While EOF(1) = False                                               'While loop that runs until file end is reached on MyFile
                 Choice = LineInput(1)                                          'Reads next line of file and sets variable as Choice
-                Nme = LineInput(1)                                             'Reads next line of file and and sets variable as Nme
+                linkCount = LineInput(1)                                       'Reads next line of file and and sets variable as linkCount
                 TreeView1.Nodes.Add(Choice)                                    'Adds Choice as a Node to the TreeView
 
-                For NoStep = 1 To Val(Nme)                                     'For Loop that runs until the number of links in Nme is reached
+                For NoStep = 1 To Val(linkCount)                               'For Loop that runs until the number of links in linkCount is reached
                     Dim linkName As String = LineInput(1)                      'Reads next line as the link name
-                    Dim m As String = LineInput(1)                             'Reads second line and sets it as variable m
-                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = m
+                    Dim linkUrl As String = LineInput(1)                       'Reads second line and sets it as variable linkUrl
+                    TreeView1.Nodes(x).Nodes.Add(linkName).Tag = linkUrl
                 Next
                 x = x + 1
             End While
