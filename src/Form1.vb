@@ -61,12 +61,12 @@ Public Class Form1
 
     End Sub
     Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        'Set variable n to equal the tag value of the selected tree view link
-        Dim n As String = TreeView1.SelectedNode.Tag
-        'if n tag value is not blank set variable n as a url to play in media player
-        If n <> "" Then
+        'Set variable url to equal the tag value of the selected tree view link
+        Dim url As String = TreeView1.SelectedNode.Tag
+        'if the tag value is not blank play url in media player
+        If url <> "" Then
             Try
-                AxWindowsMediaPlayer1.URL = n 'set mediaplayer url to equal the value of n.
+                AxWindowsMediaPlayer1.URL = url 'set mediaplayer url to equal the value of url.
             Catch ex As System.IO.FileNotFoundException
                 MsgBox("url error")
             End Try
