@@ -119,8 +119,7 @@ Public Class Form1
                 x = x + 1
             End While
         Finally
-            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-            FileClose(myIndex)                                                  'Closes MyFile
+            FileClose(1)                                                        'Closes MyFile
         End Try
         Me.Text = "Gogglebox TV - TV Channels"
         If Me.Tag = "Trial" Then
@@ -156,8 +155,7 @@ Public Class Form1
                 x = x + 1
             End While
         Finally
-            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-            FileClose(myIndex)                                                  'Closes MyFile
+            FileClose(1)                                                        'Closes MyFile
         End Try
         Me.Text = "Gogglebox TV - Radio Channels"
 
@@ -190,8 +188,7 @@ Public Class Form1
                 x = x + 1
             End While
         Finally
-            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-            FileClose(myIndex)                                                  'Closes MyFile
+            FileClose(1)                                                        'Closes MyFile
         End Try
         Me.Text = "Gogglebox TV - Movies & Trailers"
 
@@ -236,8 +233,7 @@ Public Class Form1
                 x = x + 1
             End While
         Finally
-            Dim myIndex() As Integer = {1}                                      'Declare variable to equal 1 this is for FileClose
-            FileClose(myIndex)                                                  'Closes MyFile
+            FileClose(1)                                                        'Closes MyFile
         End Try
         Me.Text = "Gogglebox TV - Adult Clips"
     End Sub
